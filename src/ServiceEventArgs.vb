@@ -11,17 +11,11 @@ End Class
 Public Class SendAppEventArgs
     Inherits EventArgs
 
-    Private ReadOnly mApp As IATVApp
-
     Public Sub New(ByVal App As IATVApp)
-        mApp = App
+        Me.App = App
     End Sub
 
     Public ReadOnly Property App() As IATVApp
-        Get
-            Return mApp
-        End Get
-    End Property
 End Class
 
 ''' <summary>
@@ -30,17 +24,11 @@ End Class
 Public Class SendMsgEventArgs
     Inherits EventArgs
 
-    Private ReadOnly mMsg As String
-
     Public Sub New(ByVal Msg As String)
-        mMsg = Msg
+        Me.Msg = Msg
     End Sub
 
     Public ReadOnly Property Msg() As String
-        Get
-            Return mMsg
-        End Get
-    End Property
 End Class
 
 ''' <summary>
@@ -49,15 +37,9 @@ End Class
 Public Class RunAppCompletedEventArgs
     Inherits EventArgs
 
-    Private ReadOnly mAppName As String
-
     Public Sub New(ByVal AppName As String)
-        mAppName = AppName
+        Me.AppName = AppName
     End Sub
 
     Public ReadOnly Property AppName() As String
-        Get
-            Return mAppName
-        End Get
-    End Property
 End Class
