@@ -9,6 +9,7 @@ End Class
 
 ''' <summary>
 ''' A caller's own IATVList, kept in a VB Collection: indexes start at 1 and keys are Strings.
+''' Add creates a key when none is given and returns it through sKey, as IATVList.Add says.
 ''' </summary>
 Class ItemList
     Implements IATVList
@@ -16,7 +17,8 @@ Class ItemList
 
     Public Function Add(ByRef Item As String, ByRef ItemKey As Integer, Optional ByRef sKey As String = "") As IATVItem Implements IATVList.Add
         Dim NewItem As New ListItem With {.Key = ItemKey, .Item = Item}
-        If sKey = "" Then mItems.Add(NewItem) Else mItems.Add(NewItem, sKey)
+        If sKey = "" Then sKey = Guid.NewGuid().ToString()
+        mItems.Add(NewItem, sKey)
         Return NewItem
     End Function
 
